@@ -68,7 +68,7 @@ Public Class Form1
 
         ' The text is converted to Integer, and non-numeric text throws InvalidCastException.
         NmbrOfLoops = txtNmbrOfLoops.Text
-        StartTime = Timer
+        StartTime = Microsoft.VisualBasic.Timer
         With PictBox
             For Ndx = 1 To NmbrOfLoops
                 ' Clearing the image first makes every loop a real change of image, and DoEvents
@@ -79,7 +79,7 @@ Public Class Form1
                 Application.DoEvents()
             Next Ndx
         End With
-        EndTime = Timer
+        EndTime = Microsoft.VisualBasic.Timer
         TimeReportLabel.Text = (Math.Round(EndTime - StartTime, 4)) & " sec"
     End Sub
     Sub RunPictBoxImageTimerTest_Move(ByVal PictBox As PictureBox, ByVal TimeReportLabel As Label, ByVal PictBoxPosnDelta As Integer)
@@ -88,7 +88,7 @@ Public Class Form1
         Dim SignOfMove As Integer = 1
 
         NmbrOfLoops = txtNmbrOfLoops.Text
-        StartTime = Timer
+        StartTime = Microsoft.VisualBasic.Timer
         With PictBox
             For Ndx = 1 To NmbrOfLoops
                 .Left = .Left + (SignOfMove * PictBoxPosnDelta)
@@ -98,7 +98,7 @@ Public Class Form1
                 Application.DoEvents()
             Next Ndx
         End With
-        EndTime = Timer
+        EndTime = Microsoft.VisualBasic.Timer
         TimeReportLabel.Text = (Math.Round(EndTime - StartTime, 4)) & " sec"
     End Sub
 
@@ -116,7 +116,7 @@ Public Class Form1
         ' near its starting width.
         Dim SizeDelta As Single = PictBox.Width / NmbrOfLoops
         Dim NewWidth As Single
-        StartTime = Timer
+        StartTime = Microsoft.VisualBasic.Timer
         With PictBox
             NewWidth = 0
             For Ndx = 1 To NmbrOfLoops
@@ -125,7 +125,7 @@ Public Class Form1
                 Application.DoEvents()
             Next Ndx
         End With
-        EndTime = Timer
+        EndTime = Microsoft.VisualBasic.Timer
         TimeReportLabel.Text = (Math.Round(EndTime - StartTime, 4)) & " sec"
     End Sub
 
