@@ -19,10 +19,16 @@ Public Class Form1
         SetPictBoxImage_All()
     End Sub
     Sub SetPictBoxImage_All()
+        Dim OldNormalImage As Image = picNormal.Image
+        Dim OldStretchedImage As Image = picStretched.Image
+
         picNormal.Image = CreateBitmap(picNormal.Width, picNormal.Height)
         ' This bitmap is one pixel tall; the box's StretchImage mode scales it to the box's full
         ' height when painting.
         picStretched.Image = CreateBitmap(picStretched.Width, 1)
+        ' The replaced bitmaps are released, so resizing the form doesn't pile them up.
+        If OldNormalImage IsNot Nothing Then OldNormalImage.Dispose()
+        If OldStretchedImage IsNot Nothing Then OldStretchedImage.Dispose()
     End Sub
     Function CreateBitmap(ByVal Bmp_Wid As Integer, ByVal Bmp_Ht As Integer) As Bitmap
         Dim PaintColor As Color
