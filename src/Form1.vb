@@ -79,9 +79,9 @@ Public Class Form1
             For Ndx = 1 To NmbrOfLoops
                 ' Clearing the image first makes every loop a real change of image, and DoEvents
                 ' lets each repaint happen inside the timed span.
-                PictBox.Image = Nothing
+                .Image = Nothing
                 Application.DoEvents()
-                PictBox.Image = Bmp
+                .Image = Bmp
                 Application.DoEvents()
             Next Ndx
         End With
