@@ -1,4 +1,4 @@
-' One test a job of ../shared/JOBS.md, driven through Form1 as the program shows it.
+' One test a job of the program, driven through Form1 as the program shows it.
 Public Class Form1Tests
 
     Private frmMain As BitmapUpdateSpeed.Form1
